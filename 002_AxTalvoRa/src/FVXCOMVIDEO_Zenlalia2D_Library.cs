@@ -466,9 +466,9 @@ namespace AxTalvoRa
             {
                 eventMulticaster = new AxFvxVideo_ZenlaliaEventMulticaster(this);
 
-                // Subscribes the multicaster to the control's _IFvxVideo_ZenlaliaEvents connection
+                // Subscribes the multicaster to the control's _IZenlanoVideo_ZenlaliaEvents connection
                 // point; the constructor throws if the control does not support that interface.
-                cookie = new AxHost.ConnectionPointCookie(ocx, eventMulticaster, typeof(TalvoRa._IFvxVideo_ZenlaliaEvents));
+                cookie = new AxHost.ConnectionPointCookie(ocx, eventMulticaster, typeof(TalvoRa._IZenlanoVideo_ZenlaliaEvents));
             }
             catch (Exception )
             {
@@ -513,7 +513,7 @@ namespace AxTalvoRa
     /// exposed to the control only through the event interface it implements.
     /// </summary>
     [ClassInterface(ClassInterfaceType.None)]
-    public class AxFvxVideo_ZenlaliaEventMulticaster : TalvoRa._IFvxVideo_ZenlaliaEvents
+    public class AxFvxVideo_ZenlaliaEventMulticaster : TalvoRa._IZenlanoVideo_ZenlaliaEvents
     {	
         /// <summary>
         /// Kept so events raised by the control can be routed back to the hosting wrapper.

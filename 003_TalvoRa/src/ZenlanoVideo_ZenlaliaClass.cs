@@ -13,7 +13,7 @@ namespace TalvoRa
     [global::System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(2)))]
     [global::System.Runtime.InteropServices.ClassInterfaceAttribute(global::System.Runtime.InteropServices.ClassInterfaceType.None)]
     [global::System.Runtime.InteropServices.ComSourceInterfacesAttribute("TalvoRa._IZenlanoVideo_ZenlaliaEvents\0\0")]
-    public class ZenlanoVideo_ZenlaliaClass : IZenlanoVideo_Zenlalia3, ZenlanoVideo_Zenlalia, _IZenlanoVideo_ZenlaliaEvents_Event, IZenlanoVideo_Zenlalia, IZenlanoVideo_Zenlalia2 {
+    public class ZenlanoVideo_ZenlaliaClass : IFvxVideo_Zenlalia3, ZenlanoVideo_Zenlalia, _IZenlanoVideo_ZenlaliaEvents_Event, IFvxVideo_Zenlalia, IFvxVideo_Zenlalia2 {
 
         // Methods
         [global::System.Runtime.InteropServices.DispIdAttribute(1)]
@@ -205,8 +205,8 @@ namespace TalvoRa
         public virtual extern void GetErrReport(out int pErrorCode);
 
         /// <summary>
-        /// The AD15 members (36 through 39) exist in this class and in IZenlanoVideo_Zenlalia2.
-        /// They are not part of IZenlanoVideo_Zenlalia, so a caller holding only that first
+        /// The AD15 members (36 through 39) exist in this class and in IFvxVideo_Zenlalia2.
+        /// They are not part of IFvxVideo_Zenlalia, so a caller holding only that first
         /// interface cannot reach them.
         /// </summary>
         [global::System.Runtime.InteropServices.DispIdAttribute(36)]
@@ -364,128 +364,128 @@ namespace TalvoRa
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         public virtual extern void GetEncoderCompReg(out int npReg1, out int npReg2);
 
-        #region Explicit interface implementation for interface TalvoRa.IZenlanoVideo_Zenlalia
+        #region Explicit interface implementation for interface TalvoRa.IFvxVideo_Zenlalia
         /// <summary>
         /// The explicit implementations in this region are what the runtime binds when the object
-        /// is used through IZenlanoVideo_Zenlalia. Each signature must match that interface
+        /// is used through IFvxVideo_Zenlalia. Each signature must match that interface
         /// exactly, otherwise the class will not load.
         /// </summary>
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia.OpenDevice();
+        extern void TalvoRa.IFvxVideo_Zenlalia.OpenDevice();
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia.CloseDevice();
+        extern void TalvoRa.IFvxVideo_Zenlalia.CloseDevice();
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia.GetCaptureType(out int npCaptureType);
+        extern void TalvoRa.IFvxVideo_Zenlalia.GetCaptureType(out int npCaptureType);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia.GetCaptureNum(out int npCaptureNum);
+        extern void TalvoRa.IFvxVideo_Zenlalia.GetCaptureNum(out int npCaptureNum);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia.SetMode([global::System.Runtime.InteropServices.InAttribute()] int nMode);
+        extern void TalvoRa.IFvxVideo_Zenlalia.SetMode([global::System.Runtime.InteropServices.InAttribute()] int nMode);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia.GetMode(out int npMode);
+        extern void TalvoRa.IFvxVideo_Zenlalia.GetMode(out int npMode);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia.SetChannel([global::System.Runtime.InteropServices.InAttribute()] int nVideoChannel);
+        extern void TalvoRa.IFvxVideo_Zenlalia.SetChannel([global::System.Runtime.InteropServices.InAttribute()] int nVideoChannel);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia.GetChannel(out int npVideoChannel);
+        extern void TalvoRa.IFvxVideo_Zenlalia.GetChannel(out int npVideoChannel);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia.SetVideoOffset([global::System.Runtime.InteropServices.InAttribute()] int nVideoOffset);
+        extern void TalvoRa.IFvxVideo_Zenlalia.SetVideoOffset([global::System.Runtime.InteropServices.InAttribute()] int nVideoOffset);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia.GetVideoOffset(out int npVideoOffset);
+        extern void TalvoRa.IFvxVideo_Zenlalia.GetVideoOffset(out int npVideoOffset);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia.SetExposureTime([global::System.Runtime.InteropServices.InAttribute()] int nExposureTime);
+        extern void TalvoRa.IFvxVideo_Zenlalia.SetExposureTime([global::System.Runtime.InteropServices.InAttribute()] int nExposureTime);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia.GetExposureTime(out int npExposureTime);
+        extern void TalvoRa.IFvxVideo_Zenlalia.GetExposureTime(out int npExposureTime);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia.SetBinarizeMode([global::System.Runtime.InteropServices.InAttribute()] int nBinarizeMode);
+        extern void TalvoRa.IFvxVideo_Zenlalia.SetBinarizeMode([global::System.Runtime.InteropServices.InAttribute()] int nBinarizeMode);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia.GetBinarizeMode(out int npBinarizeMode);
+        extern void TalvoRa.IFvxVideo_Zenlalia.GetBinarizeMode(out int npBinarizeMode);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia.SetSimultaneousGrab([global::System.Runtime.InteropServices.InAttribute()] int nSimGrab);
+        extern void TalvoRa.IFvxVideo_Zenlalia.SetSimultaneousGrab([global::System.Runtime.InteropServices.InAttribute()] int nSimGrab);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia.GetSimultaneousGrab(out int npSimGrab);
+        extern void TalvoRa.IFvxVideo_Zenlalia.GetSimultaneousGrab(out int npSimGrab);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia.SetCameraSpeed([global::System.Runtime.InteropServices.InAttribute()] int nCameraSpeed, [global::System.Runtime.InteropServices.InAttribute()] int nLineNum);
+        extern void TalvoRa.IFvxVideo_Zenlalia.SetCameraSpeed([global::System.Runtime.InteropServices.InAttribute()] int nCameraSpeed, [global::System.Runtime.InteropServices.InAttribute()] int nLineNum);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia.GetCameraSpeed(out int npCameraSpeed, out int npLineNum);
+        extern void TalvoRa.IFvxVideo_Zenlalia.GetCameraSpeed(out int npCameraSpeed, out int npLineNum);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia.SetInterlace([global::System.Runtime.InteropServices.InAttribute()] int nInterlace);
+        extern void TalvoRa.IFvxVideo_Zenlalia.SetInterlace([global::System.Runtime.InteropServices.InAttribute()] int nInterlace);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia.GetInterlace(out int npInterlace);
+        extern void TalvoRa.IFvxVideo_Zenlalia.GetInterlace(out int npInterlace);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia.SetTrigger([global::System.Runtime.InteropServices.InAttribute()] int nTrigger);
+        extern void TalvoRa.IFvxVideo_Zenlalia.SetTrigger([global::System.Runtime.InteropServices.InAttribute()] int nTrigger);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia.GetTrigger(out int npTrigger);
+        extern void TalvoRa.IFvxVideo_Zenlalia.GetTrigger(out int npTrigger);
 
         /// <summary>
         /// Same IUnknown marshaling as the public GetCaptureSize. The argument must be a COM
         /// object.
         /// </summary>
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia.GetCaptureSize([global::System.Runtime.InteropServices.InAttribute()] [global::System.Runtime.InteropServices.MarshalAs(global::System.Runtime.InteropServices.UnmanagedType.IUnknown)] object pSize);
+        extern void TalvoRa.IFvxVideo_Zenlalia.GetCaptureSize([global::System.Runtime.InteropServices.InAttribute()] [global::System.Runtime.InteropServices.MarshalAs(global::System.Runtime.InteropServices.UnmanagedType.IUnknown)] object pSize);
 
         /// <summary>
         /// Kept as an In-attributed ref to match the interface declaration. Keep it in step with
         /// the public member.
         /// </summary>
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia.GetBpp([global::System.Runtime.InteropServices.InAttribute()] ref int npBpp);
+        extern void TalvoRa.IFvxVideo_Zenlalia.GetBpp([global::System.Runtime.InteropServices.InAttribute()] ref int npBpp);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia.GetImageType(out int npImageType);
+        extern void TalvoRa.IFvxVideo_Zenlalia.GetImageType(out int npImageType);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia.GetLayerNum([global::System.Runtime.InteropServices.InAttribute()] ref int npLayerNum);
+        extern void TalvoRa.IFvxVideo_Zenlalia.GetLayerNum([global::System.Runtime.InteropServices.InAttribute()] ref int npLayerNum);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia.GrabSync([global::System.Runtime.InteropServices.InAttribute()] [global::System.Runtime.InteropServices.MarshalAs(global::System.Runtime.InteropServices.UnmanagedType.IUnknown)] object pIZenlanoImage);
+        extern void TalvoRa.IFvxVideo_Zenlalia.GrabSync([global::System.Runtime.InteropServices.InAttribute()] [global::System.Runtime.InteropServices.MarshalAs(global::System.Runtime.InteropServices.UnmanagedType.IUnknown)] object pIZenlanoImage);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia.GrabASync([global::System.Runtime.InteropServices.InAttribute()] [global::System.Runtime.InteropServices.MarshalAs(global::System.Runtime.InteropServices.UnmanagedType.IUnknown)] object pIZenlanoImage);
+        extern void TalvoRa.IFvxVideo_Zenlalia.GrabASync([global::System.Runtime.InteropServices.InAttribute()] [global::System.Runtime.InteropServices.MarshalAs(global::System.Runtime.InteropServices.UnmanagedType.IUnknown)] object pIZenlanoImage);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia.GrabASyncStatus();
+        extern void TalvoRa.IFvxVideo_Zenlalia.GrabASyncStatus();
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia.IsValidCaptureMode([global::System.Runtime.InteropServices.InAttribute()] int nMode, out bool bpResult);
+        extern void TalvoRa.IFvxVideo_Zenlalia.IsValidCaptureMode([global::System.Runtime.InteropServices.InAttribute()] int nMode, out bool bpResult);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia.SetBinarizeThreshold([global::System.Runtime.InteropServices.InAttribute()] int nThreshold);
+        extern void TalvoRa.IFvxVideo_Zenlalia.SetBinarizeThreshold([global::System.Runtime.InteropServices.InAttribute()] int nThreshold);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia.GetBinarizeThreshold(out int npThreshold);
+        extern void TalvoRa.IFvxVideo_Zenlalia.GetBinarizeThreshold(out int npThreshold);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia.ChangeImageSize([global::System.Runtime.InteropServices.InAttribute()] [global::System.Runtime.InteropServices.MarshalAs(global::System.Runtime.InteropServices.UnmanagedType.IUnknown)] object pIZenlanoImage);
+        extern void TalvoRa.IFvxVideo_Zenlalia.ChangeImageSize([global::System.Runtime.InteropServices.InAttribute()] [global::System.Runtime.InteropServices.MarshalAs(global::System.Runtime.InteropServices.UnmanagedType.IUnknown)] object pIZenlanoImage);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia.GetErrReport(out int pErrorCode);
+        extern void TalvoRa.IFvxVideo_Zenlalia.GetErrReport(out int pErrorCode);
 
         /// <summary>
         /// VideoConfFile is reachable only through the two interfaces. The class has no public
-        /// property for it, so callers must cast to IZenlanoVideo_Zenlalia or
-        /// IZenlanoVideo_Zenlalia2 to read or write it.
+        /// property for it, so callers must cast to IFvxVideo_Zenlalia or
+        /// IFvxVideo_Zenlalia2 to read or write it.
         /// </summary>
-        extern string TalvoRa.IZenlanoVideo_Zenlalia.VideoConfFile {
+        extern string TalvoRa.IFvxVideo_Zenlalia.VideoConfFile {
             // The getter returns a BSTR. The marshaler copies it into a managed string and frees
             // the native string.
             [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
@@ -499,119 +499,119 @@ namespace TalvoRa
             set;
         }
         #endregion
-        #region Explicit interface implementation for interface TalvoRa.IZenlanoVideo_Zenlalia2
+        #region Explicit interface implementation for interface TalvoRa.IFvxVideo_Zenlalia2
         /// <summary>
-        /// IZenlanoVideo_Zenlalia2 repeats every member of the first interface and then adds the
+        /// IFvxVideo_Zenlalia2 repeats every member of the first interface and then adds the
         /// AD15 calls. Its declaration order here mirrors that layout.
         /// </summary>
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.OpenDevice();
+        extern void TalvoRa.IFvxVideo_Zenlalia2.OpenDevice();
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.CloseDevice();
+        extern void TalvoRa.IFvxVideo_Zenlalia2.CloseDevice();
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.GetCaptureType(out int npCaptureType);
+        extern void TalvoRa.IFvxVideo_Zenlalia2.GetCaptureType(out int npCaptureType);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.GetCaptureNum(out int npCaptureNum);
+        extern void TalvoRa.IFvxVideo_Zenlalia2.GetCaptureNum(out int npCaptureNum);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.SetMode([global::System.Runtime.InteropServices.InAttribute()] int nMode);
+        extern void TalvoRa.IFvxVideo_Zenlalia2.SetMode([global::System.Runtime.InteropServices.InAttribute()] int nMode);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.GetMode(out int npMode);
+        extern void TalvoRa.IFvxVideo_Zenlalia2.GetMode(out int npMode);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.SetChannel([global::System.Runtime.InteropServices.InAttribute()] int nVideoChannel);
+        extern void TalvoRa.IFvxVideo_Zenlalia2.SetChannel([global::System.Runtime.InteropServices.InAttribute()] int nVideoChannel);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.GetChannel(out int npVideoChannel);
+        extern void TalvoRa.IFvxVideo_Zenlalia2.GetChannel(out int npVideoChannel);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.SetVideoOffset([global::System.Runtime.InteropServices.InAttribute()] int nVideoOffset);
+        extern void TalvoRa.IFvxVideo_Zenlalia2.SetVideoOffset([global::System.Runtime.InteropServices.InAttribute()] int nVideoOffset);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.GetVideoOffset(out int npVideoOffset);
+        extern void TalvoRa.IFvxVideo_Zenlalia2.GetVideoOffset(out int npVideoOffset);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.SetExposureTime([global::System.Runtime.InteropServices.InAttribute()] int nExposureTime);
+        extern void TalvoRa.IFvxVideo_Zenlalia2.SetExposureTime([global::System.Runtime.InteropServices.InAttribute()] int nExposureTime);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.GetExposureTime(out int npExposureTime);
+        extern void TalvoRa.IFvxVideo_Zenlalia2.GetExposureTime(out int npExposureTime);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.SetBinarizeMode([global::System.Runtime.InteropServices.InAttribute()] int nBinarizeMode);
+        extern void TalvoRa.IFvxVideo_Zenlalia2.SetBinarizeMode([global::System.Runtime.InteropServices.InAttribute()] int nBinarizeMode);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.GetBinarizeMode(out int npBinarizeMode);
+        extern void TalvoRa.IFvxVideo_Zenlalia2.GetBinarizeMode(out int npBinarizeMode);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.SetSimultaneousGrab([global::System.Runtime.InteropServices.InAttribute()] int nSimGrab);
+        extern void TalvoRa.IFvxVideo_Zenlalia2.SetSimultaneousGrab([global::System.Runtime.InteropServices.InAttribute()] int nSimGrab);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.GetSimultaneousGrab(out int npSimGrab);
+        extern void TalvoRa.IFvxVideo_Zenlalia2.GetSimultaneousGrab(out int npSimGrab);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.SetCameraSpeed([global::System.Runtime.InteropServices.InAttribute()] int nCameraSpeed, [global::System.Runtime.InteropServices.InAttribute()] int nLineNum);
+        extern void TalvoRa.IFvxVideo_Zenlalia2.SetCameraSpeed([global::System.Runtime.InteropServices.InAttribute()] int nCameraSpeed, [global::System.Runtime.InteropServices.InAttribute()] int nLineNum);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.GetCameraSpeed(out int npCameraSpeed, out int npLineNum);
+        extern void TalvoRa.IFvxVideo_Zenlalia2.GetCameraSpeed(out int npCameraSpeed, out int npLineNum);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.SetInterlace([global::System.Runtime.InteropServices.InAttribute()] int nInterlace);
+        extern void TalvoRa.IFvxVideo_Zenlalia2.SetInterlace([global::System.Runtime.InteropServices.InAttribute()] int nInterlace);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.GetInterlace(out int npInterlace);
+        extern void TalvoRa.IFvxVideo_Zenlalia2.GetInterlace(out int npInterlace);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.SetTrigger([global::System.Runtime.InteropServices.InAttribute()] int nTrigger);
+        extern void TalvoRa.IFvxVideo_Zenlalia2.SetTrigger([global::System.Runtime.InteropServices.InAttribute()] int nTrigger);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.GetTrigger(out int npTrigger);
+        extern void TalvoRa.IFvxVideo_Zenlalia2.GetTrigger(out int npTrigger);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.GetCaptureSize([global::System.Runtime.InteropServices.InAttribute()] [global::System.Runtime.InteropServices.MarshalAs(global::System.Runtime.InteropServices.UnmanagedType.IUnknown)] object pSize);
+        extern void TalvoRa.IFvxVideo_Zenlalia2.GetCaptureSize([global::System.Runtime.InteropServices.InAttribute()] [global::System.Runtime.InteropServices.MarshalAs(global::System.Runtime.InteropServices.UnmanagedType.IUnknown)] object pSize);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.GetBpp([global::System.Runtime.InteropServices.InAttribute()] ref int npBpp);
+        extern void TalvoRa.IFvxVideo_Zenlalia2.GetBpp([global::System.Runtime.InteropServices.InAttribute()] ref int npBpp);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.GetImageType(out int npImageType);
+        extern void TalvoRa.IFvxVideo_Zenlalia2.GetImageType(out int npImageType);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.GetLayerNum([global::System.Runtime.InteropServices.InAttribute()] ref int npLayerNum);
+        extern void TalvoRa.IFvxVideo_Zenlalia2.GetLayerNum([global::System.Runtime.InteropServices.InAttribute()] ref int npLayerNum);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.GrabSync([global::System.Runtime.InteropServices.InAttribute()] [global::System.Runtime.InteropServices.MarshalAs(global::System.Runtime.InteropServices.UnmanagedType.IUnknown)] object pIZenlanoImage);
+        extern void TalvoRa.IFvxVideo_Zenlalia2.GrabSync([global::System.Runtime.InteropServices.InAttribute()] [global::System.Runtime.InteropServices.MarshalAs(global::System.Runtime.InteropServices.UnmanagedType.IUnknown)] object pIZenlanoImage);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.GrabASync([global::System.Runtime.InteropServices.InAttribute()] [global::System.Runtime.InteropServices.MarshalAs(global::System.Runtime.InteropServices.UnmanagedType.IUnknown)] object pIZenlanoImage);
+        extern void TalvoRa.IFvxVideo_Zenlalia2.GrabASync([global::System.Runtime.InteropServices.InAttribute()] [global::System.Runtime.InteropServices.MarshalAs(global::System.Runtime.InteropServices.UnmanagedType.IUnknown)] object pIZenlanoImage);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.GrabASyncStatus();
+        extern void TalvoRa.IFvxVideo_Zenlalia2.GrabASyncStatus();
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.IsValidCaptureMode([global::System.Runtime.InteropServices.InAttribute()] int nMode, out bool bpResult);
+        extern void TalvoRa.IFvxVideo_Zenlalia2.IsValidCaptureMode([global::System.Runtime.InteropServices.InAttribute()] int nMode, out bool bpResult);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.SetBinarizeThreshold([global::System.Runtime.InteropServices.InAttribute()] int nThreshold);
+        extern void TalvoRa.IFvxVideo_Zenlalia2.SetBinarizeThreshold([global::System.Runtime.InteropServices.InAttribute()] int nThreshold);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.GetBinarizeThreshold(out int npThreshold);
+        extern void TalvoRa.IFvxVideo_Zenlalia2.GetBinarizeThreshold(out int npThreshold);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.ChangeImageSize([global::System.Runtime.InteropServices.InAttribute()] [global::System.Runtime.InteropServices.MarshalAs(global::System.Runtime.InteropServices.UnmanagedType.IUnknown)] object pIZenlanoImage);
+        extern void TalvoRa.IFvxVideo_Zenlalia2.ChangeImageSize([global::System.Runtime.InteropServices.InAttribute()] [global::System.Runtime.InteropServices.MarshalAs(global::System.Runtime.InteropServices.UnmanagedType.IUnknown)] object pIZenlanoImage);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.GetErrReport(out int pErrorCode);
+        extern void TalvoRa.IFvxVideo_Zenlalia2.GetErrReport(out int pErrorCode);
 
         /// <summary>
         /// This is the same property as on the first interface, but it is exposed through
-        /// IZenlanoVideo_Zenlalia2. Both property declarations must keep the BStr marshaling on
+        /// IFvxVideo_Zenlalia2. Both property declarations must keep the BStr marshaling on
         /// the getter and the setter.
         /// </summary>
-        extern string TalvoRa.IZenlanoVideo_Zenlalia2.VideoConfFile {
+        extern string TalvoRa.IFvxVideo_Zenlalia2.VideoConfFile {
             [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
             [return: global::System.Runtime.InteropServices.MarshalAs(global::System.Runtime.InteropServices.UnmanagedType.BStr)]
             get;
@@ -622,22 +622,22 @@ namespace TalvoRa
         }
 
         /// <summary>
-        /// The AD15 calls appear at the end of the IZenlanoVideo_Zenlalia2 region. ContinuousGrab
+        /// The AD15 calls appear at the end of the IFvxVideo_Zenlalia2 region. ContinuousGrab
         /// and the line-scan, clock and encoder members are not declared for this interface or the
         /// first one, so they can only be reached through the class itself or interfaces not listed
         /// in these regions.
         /// </summary>
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.AD15Open();
+        extern void TalvoRa.IFvxVideo_Zenlalia2.AD15Open();
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.AD15Close();
+        extern void TalvoRa.IFvxVideo_Zenlalia2.AD15Close();
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.AD15GetParam(out int npDir, out int np1stDelay, out int np2ndDelay);
+        extern void TalvoRa.IFvxVideo_Zenlalia2.AD15GetParam(out int npDir, out int np1stDelay, out int np2ndDelay);
 
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        extern void TalvoRa.IZenlanoVideo_Zenlalia2.AD15SetParam([global::System.Runtime.InteropServices.InAttribute()] int nDir, [global::System.Runtime.InteropServices.InAttribute()] int n1stDelay, [global::System.Runtime.InteropServices.InAttribute()] int n2ndDelay);
+        extern void TalvoRa.IFvxVideo_Zenlalia2.AD15SetParam([global::System.Runtime.InteropServices.InAttribute()] int nDir, [global::System.Runtime.InteropServices.InAttribute()] int n1stDelay, [global::System.Runtime.InteropServices.InAttribute()] int n2ndDelay);
         #endregion
     }
 }

@@ -30,7 +30,10 @@ Friend Module Harness
         Enqueue(Function(f) TypeOf f Is T AndAlso (ready Is Nothing OrElse ready(DirectCast(f, T))), Sub(f) act(DirectCast(f, T)))
     End Sub
 
-    ''' <summary>The next message box is closed and its text kept in Messages.</summary>
+    ''' <summary>
+    ''' The next message box is closed and its text kept in Messages (Mono's message box form holds
+    ''' its text in the field msgbox_text).
+    ''' </summary>
     Sub AnswerMessage()
         Enqueue(Function(f) f.GetType().Name = "MessageBoxForm",
                 Sub(f)
@@ -39,7 +42,10 @@ Friend Module Harness
                 End Sub)
     End Sub
 
-    ''' <summary>The next file dialog gets the path typed into its name box and its button pressed.</summary>
+    ''' <summary>
+    ''' The next file dialog (Mono's DialogForm) gets the path typed into its name box and its button
+    ''' pressed.
+    ''' </summary>
     Sub AnswerFileDialog(ByVal path As String, ByVal button As String)
         Enqueue(Function(f) f.GetType().Name = "DialogForm",
                 Sub(f)

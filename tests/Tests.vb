@@ -110,9 +110,8 @@ Public Class Tests
         CheckEqual("Stop", main.btnFreerun.Text, "button while running")
         Check(Not main.btnGrab.Enabled, "Grab disabled while running")
         CheckEqual(100, main.Timer1.Interval, "interval")
-        Dim first As Bitmap = Nothing
         Check(WaitFor(Function() main.txtGrabTime.Text <> ""), "a frame grabbed")
-        first = Picture(main.AxFvxDisplayEx1)
+        Dim first As Bitmap = Picture(main.AxFvxDisplayEx1)
         Check(WaitFor(Function() Not SamePicture(first, Picture(main.AxFvxDisplayEx1))), "frames keep coming")
         main.btnFreerun.PerformClick()
         CheckEqual("Freerun", main.btnFreerun.Text, "button after stop")
@@ -154,7 +153,7 @@ Public Class Tests
         Dim display As AxFVXCOMDISPLAYEXLib.AxFvxDisplayEx = main.AxFvxDisplayEx1
         main.btnDispFull.PerformClick()
         Check(Double.IsInfinity(display.Magnification), "Full with no camera")
-        Picture(display)
+        Picture(display) ' drawing at that magnification must not fail
         AnswerVideoConfFile(SampleFile("AreaCamera.txt"))
         main.btnResetVideoConfFile.PerformClick()
         main.btnDisp1.PerformClick()

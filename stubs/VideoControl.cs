@@ -18,6 +18,7 @@ namespace Stubs
     {
         const int ErrParameter = 10005;
         const int ErrInterface = 10006;
+        const int ErrMemory = 10010;
         const int ErrAlreadyOpen = 10021;
         const int ErrNotOpen = 10022;
         const int ErrTimeout = 10041;
@@ -118,7 +119,14 @@ namespace Stubs
         public void ChangeImageSize(object pIFvxImage)
         {
             RequireOpened();
-            Image(pIFvxImage).Resize(width, height);
+            try
+            {
+                Image(pIFvxImage).Resize(width, height);
+            }
+            catch (Exception e) when (e is OutOfMemoryException || e is OverflowException)
+            {
+                throw Fail(ErrMemory);
+            }
         }
 
         public void GetCaptureSize(object pSize) { ChangeImageSize(pSize); }

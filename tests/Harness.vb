@@ -102,6 +102,17 @@ Friend Module Harness
         Return main
     End Function
 
+    ''' <summary>The code that CloseDevice reports: 10022 when the device is already closed.</summary>
+    Function CloseDeviceErr(ByVal video As AxTalvoRa.AxFvxVideo_Zenlalia) As Integer
+        Dim code As Integer
+        Try
+            video.CloseDevice()
+        Catch ex As Runtime.InteropServices.COMException
+            video.GetErrReport(code)
+        End Try
+        Return code
+    End Function
+
     Function Picture(ByVal control As Control) As Bitmap
         Dim result As New Bitmap(control.Width, control.Height)
         control.DrawToBitmap(result, New Rectangle(Point.Empty, control.Size))

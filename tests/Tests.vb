@@ -75,6 +75,22 @@ Public Class Tests
         main.Close()
     End Sub
 
+    ' A device that opens but whose image can't be sized still counts as open, so closing the form
+    ' closes it.
+    Public Shared Sub VideoConfFile_AFailedImageSizeKeepsTheDeviceClosable()
+        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".txt")
+        IO.File.WriteAllLines(path, {"Width=50000", "Height=50000", "CaptureType=1"})
+        Dim main As MainBehindLicence = ShowMain()
+        Dim video As AxTalvoRa.AxFvxVideo_Zenlalia = main.AxFvxVideo_Zenlalia1
+        AnswerVideoConfFile(path)
+        AnswerMessage()
+        main.btnResetVideoConfFile.PerformClick()
+        CheckEqual("メモリの確保に失敗しました。", Messages.Single(), "message")
+        main.Close()
+        CheckEqual(10022, CloseDeviceErr(video), "the device was closed with the form")
+        IO.File.Delete(path)
+    End Sub
+
     '-----------------------------------------------------
     '　J3 Grab
     '-----------------------------------------------------
@@ -220,13 +236,7 @@ Public Class Tests
         Dim main As MainBehindLicence = ShowMainWithCamera()
         Dim video As AxTalvoRa.AxFvxVideo_Zenlalia = main.AxFvxVideo_Zenlalia1
         main.Close()
-        Dim code As Integer
-        Try
-            video.CloseDevice()
-        Catch ex As COMException
-            video.GetErrReport(code)
-        End Try
-        CheckEqual(10022, code, "the device was already closed")
+        CheckEqual(10022, CloseDeviceErr(video), "the device was already closed")
     End Sub
 
     '-----------------------------------------------------

@@ -1,8 +1,8 @@
 Imports FVXCOMDISPLAYEXLib
 
 ''' <summary>
-''' Main form. m_blnVideoOpened is True only after OpenDevice and ChangeImageSize both succeed, and
-''' it gates CloseDevice, timer grabs and trigger changes.
+''' Main form. m_blnVideoOpened is True once OpenDevice succeeds, even if ChangeImageSize then fails,
+''' and it gates CloseDevice, timer grabs and trigger changes.
 ''' </summary>
 Public Class frmMain
     '-----------------------------------------------------
@@ -79,11 +79,11 @@ Public Class frmMain
                 AxFvxVideo_Zenlalia1.VideoConfFile = m_strVideoConfFilePath
                 '入力デバイス(カメラ)を初期化(オープン)
                 AxFvxVideo_Zenlalia1.OpenDevice()
-                'キャプチャーオブジェクトのサイズ設定
-                AxFvxVideo_Zenlalia1.ChangeImageSize(AxFvxImage1.GetOcx())
                 'OpenDevice実行済みフラグをセット
                 'OpenDeivce後にVideoConfFileを変更するとエラーになる
                 m_blnVideoOpened = True
+                'キャプチャーオブジェクトのサイズ設定
+                AxFvxVideo_Zenlalia1.ChangeImageSize(AxFvxImage1.GetOcx())
                 '画像入力ボタンを有効化
                 btnGrab.Enabled = True
                 btnFreerun.Enabled = True

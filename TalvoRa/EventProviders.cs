@@ -31,30 +31,10 @@ namespace TalvoRa {
                 m_ConnectionPoint;
         
         private void Init() {
-            System.Runtime.InteropServices.ComTypes.IConnectionPoint pCP = null;
-            // The 16 bytes are read in System.Guid byte-array order, so the first three groups are
-            // little-endian; they name the event interface whose connection point is looked up.
-            System.Guid g = new System.Guid(new byte[] {
-                        206,
-                        86,
-                        160,
-                        170,
-                        13,
-                        160,
-                        213,
-                        17,
-                        132,
-                        58,
-                        0,
-                        64,
-                        180,
-                        17,
-                        112,
-                        23});
+            System.Guid g = typeof(_IZenlanoVideo_ZenlaliaEvents).GUID;
             // FindConnectionPoint throws a COMException when the container has no connection point
             // for this interface, so Init fails before the sink list is created.
-            this.m_ConnectionPointContainer.FindConnectionPoint(ref g, out pCP);
-            this.m_ConnectionPoint = ((System.Runtime.InteropServices.ComTypes.IConnectionPoint)(pCP));
+            this.m_ConnectionPointContainer.FindConnectionPoint(ref g, out this.m_ConnectionPoint);
             this.m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
         
@@ -96,28 +76,8 @@ namespace TalvoRa {
                 m_ConnectionPoint;
         
         private void Init() {
-            System.Runtime.InteropServices.ComTypes.IConnectionPoint pCP = null;
-            // Same byte layout as the other provider; this identifies the property-change event
-            // interface.
-            System.Guid g = new System.Guid(new byte[] {
-                        65,
-                        205,
-                        194,
-                        93,
-                        215,
-                        160,
-                        213,
-                        17,
-                        132,
-                        72,
-                        0,
-                        64,
-                        180,
-                        17,
-                        112,
-                        23});
-            this.m_ConnectionPointContainer.FindConnectionPoint(ref g, out pCP);
-            this.m_ConnectionPoint = ((System.Runtime.InteropServices.ComTypes.IConnectionPoint)(pCP));
+            System.Guid g = typeof(_IZenlanoComVideo_ZenlaliaPropEvents).GUID;
+            this.m_ConnectionPointContainer.FindConnectionPoint(ref g, out this.m_ConnectionPoint);
             this.m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
         

@@ -10,7 +10,7 @@ namespace TalvoRa
     /// </summary>
     [global::System.Runtime.InteropServices.ComImportAttribute()]
     [global::System.Runtime.InteropServices.GuidAttribute("AAA056CD-A00D-11D5-843A-0040B4117017")]
-    [global::System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(2)))]
+    [global::System.Runtime.InteropServices.TypeLibTypeAttribute(global::System.Runtime.InteropServices.TypeLibTypeFlags.FCanCreate)]
     [global::System.Runtime.InteropServices.ClassInterfaceAttribute(global::System.Runtime.InteropServices.ClassInterfaceType.None)]
     [global::System.Runtime.InteropServices.ComSourceInterfacesAttribute("TalvoRa._IZenlanoVideo_ZenlaliaEvents\0\0")]
     public class ZenlanoVideo_ZenlaliaClass : IFvxVideo_Zenlalia3, ZenlanoVideo_Zenlalia, _IZenlanoVideo_ZenlaliaEvents_Event, IFvxVideo_Zenlalia, IFvxVideo_Zenlalia2 {

@@ -8,7 +8,7 @@ Imports FVXCOMDISPLAYEXLib
 Public Class Tests
 
     '-----------------------------------------------------
-    '　J1 ライセンス認証
+    '　ライセンス認証
     '-----------------------------------------------------
     Public Shared Sub Licence_EmptyKeyIsRefusedAndTheServerRefusesAKey()
         Dim licence As New frmLicence
@@ -27,7 +27,7 @@ Public Class Tests
     End Sub
 
     '-----------------------------------------------------
-    '　J2 ビデオ設定ファイル選択
+    '　ビデオ設定ファイル選択
     '-----------------------------------------------------
     Public Shared Sub VideoConfFile_BrowsingToTheAreaCameraFileOpensTheCamera()
         Dim main As MainBehindLicence = ShowMain()
@@ -92,7 +92,7 @@ Public Class Tests
     End Sub
 
     '-----------------------------------------------------
-    '　J3 Grab
+    '　Grab
     '-----------------------------------------------------
     Public Shared Sub Grab_DrawsANewFrameAndShowsItsTime()
         Dim main As MainBehindLicence = ShowMainWithCamera()
@@ -118,7 +118,7 @@ Public Class Tests
     End Sub
 
     '-----------------------------------------------------
-    '　J4 Freerun
+    '　Freerun
     '-----------------------------------------------------
     Public Shared Sub Freerun_StartsAndStops()
         Dim main As MainBehindLicence = ShowMainWithCamera()
@@ -148,7 +148,7 @@ Public Class Tests
     End Sub
 
     '-----------------------------------------------------
-    '　J5 トリガモード
+    '　トリガモード
     '-----------------------------------------------------
     Public Shared Sub Trigger_TheListIndexReachesTheVideoControl()
         Dim main As MainBehindLicence = ShowMainWithCamera()
@@ -162,7 +162,7 @@ Public Class Tests
     End Sub
 
     '-----------------------------------------------------
-    '　J6 表示サイズ
+    '　表示サイズ
     '-----------------------------------------------------
     Public Shared Sub DisplaySize_ButtonsKeepTheirLimits()
         Dim main As MainBehindLicence = ShowMain()
@@ -190,7 +190,7 @@ Public Class Tests
     End Sub
 
     '-----------------------------------------------------
-    '　J7 AScope
+    '　AScope
     '-----------------------------------------------------
     Public Shared Sub AScope_TurnsOnAndOff()
         Dim main As MainBehindLicence = ShowMainWithCamera()
@@ -205,7 +205,7 @@ Public Class Tests
     End Sub
 
     '-----------------------------------------------------
-    '　J8 画像ファイル保存
+    '　画像ファイル保存
     '-----------------------------------------------------
     Public Shared Sub Save_WritesABitmapOfTheFrameSize()
         Dim main As MainBehindLicence = ShowMainWithCamera()
@@ -230,7 +230,7 @@ Public Class Tests
     End Sub
 
     '-----------------------------------------------------
-    '　J9 終了
+    '　終了
     '-----------------------------------------------------
     Public Shared Sub Close_ClosesTheDevice()
         Dim main As MainBehindLicence = ShowMainWithCamera()
@@ -240,7 +240,7 @@ Public Class Tests
     End Sub
 
     '-----------------------------------------------------
-    '　L1, L2 ライブラリ
+    '　ライブラリ
     '-----------------------------------------------------
     Public Shared Sub AxFvxVideo_ForwardsToItsControlOnlyOnceInitialised()
         Dim video As New AxTalvoRa.AxFvxVideo_Zenlalia()
